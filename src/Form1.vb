@@ -1,0 +1,82 @@
+Public Class Form1
+
+    'Incluir um objeto
+    Private Sub btnIncluirObjeto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIncluirObjeto.Click
+
+        ' incluir um cliente
+        Dim db As New ClientesDB()
+        Dim novoCliente As New Cliente()
+
+        novoCliente.nome = "Fulano"
+        novoCliente.email = "fulano@mail.example"
+
+        Dim cliente As Cliente
+        cliente = novoCliente
+
+        db.Clientes.Add(cliente)
+        db.SaveChanges()
+
+        ConsultaObjetos(db)
+
+    End Sub
+
+    'Alterar um Objeto 
+    Private Sub bntAlterarObjeto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntAlterarObjeto.Click
+
+        Dim db As New ClientesDB()
+
+        'alterar o cliente com Id = 1
+
+        Dim clienteAlterado As Cliente = (From i In db.Clientes Where i.Id = 1).First()
+
+        ' SaveChanges writes this tracked e-mail change; First throws if no customer with Id 1
+        ' exists.
+        clienteAlterado.email = "fulano@outro.example"
+        db.SaveChanges()
+
+        ConsultaObjetos(db)
+
+    End Sub
+
+    'Excluir um Objeto
+    Private Sub btnDeletarObjeto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletarObjeto.Click
+
+        Dim db As New ClientesDB()
+        ' First throws if no customer with Id 3 exists, so deleting again after the row is gone
+        ' fails.
+        Dim clienteDeletado As Cliente = (From i In db.Clientes Where i.Id = 3).First()
+
+        db.Clientes.Attach(clienteDeletado)
+        ' The Deleted state makes SaveChanges remove this customer's row.
+        db.Entry(clienteDeletado).State = EntityState.Deleted
+        db.SaveChanges()
+
+        ConsultaObjetos(db)
+
+    End Sub
+
+    ''' <summary>
+    ''' Enumerating Clientes queries the database, so the list shows only saved rows; callers
+    ''' refresh after SaveChanges.
+    ''' </summary>
+    Private Sub ConsultaObjetos(ByVal _db As ClientesDB)
+
+        lstObjetos.Items.Clear()
+
+        ' Listar os objetos no Banco de dados
+        For Each _cliente As Cliente In _db.Clientes
+            lstObjetos.Items.Add(_cliente.Id & "-" & _cliente.nome & "-" & _cliente.email)
+        Next
+
+    End Sub
+
+    Private Sub btnSair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSair.Click
+        Application.Exit()
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim _db As New ClientesDB()
+        ConsultaObjetos(_db)
+    End Sub
+
+End Class
