@@ -3,7 +3,7 @@ Imports System.Data.Entity
 ''' <summary>
 ''' Without a constructor, EF picks the database by convention from this class's name.
 ''' </summary>
-Public Class Contexto
+Public Class ClientesDB
     Inherits DbContext
 
     '' clientes do contexto. São automaticamente carregados
