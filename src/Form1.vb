@@ -17,6 +17,7 @@ Public Class Form1
         db.SaveChanges()
 
         ConsultaObjetos(db)
+        db.Dispose()
 
     End Sub
 
@@ -27,14 +28,19 @@ Public Class Form1
 
         'alterar o cliente com Id = 1
 
-        Dim clienteAlterado As Cliente = (From i In db.Clientes Where i.Id = 1).First()
+        Dim clienteAlterado As Cliente = (From i In db.Clientes Where i.Id = 1).FirstOrDefault()
 
-        ' SaveChanges writes this tracked e-mail change; First throws if no customer with Id 1
-        ' exists.
-        clienteAlterado.email = "fulano@outro.example"
-        db.SaveChanges()
+        ' SaveChanges writes this tracked e-mail change; without a customer with Id 1 the user is
+        ' told that there is nothing to change.
+        If clienteAlterado Is Nothing Then
+            MessageBox.Show("Não há cliente com Id = 1 para alterar.")
+        Else
+            clienteAlterado.email = "fulano@outro.example"
+            db.SaveChanges()
+        End If
 
         ConsultaObjetos(db)
+        db.Dispose()
 
     End Sub
 
@@ -42,16 +48,20 @@ Public Class Form1
     Private Sub btnDeletarObjeto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletarObjeto.Click
 
         Dim db As New ClientesDB()
-        ' First throws if no customer with Id 3 exists, so deleting again after the row is gone
-        ' fails.
-        Dim clienteDeletado As Cliente = (From i In db.Clientes Where i.Id = 3).First()
+        ' Without a customer with Id 3 the user is told that there is nothing to delete.
+        Dim clienteDeletado As Cliente = (From i In db.Clientes Where i.Id = 3).FirstOrDefault()
 
-        db.Clientes.Attach(clienteDeletado)
-        ' The Deleted state makes SaveChanges remove this customer's row.
-        db.Entry(clienteDeletado).State = EntityState.Deleted
-        db.SaveChanges()
+        If clienteDeletado Is Nothing Then
+            MessageBox.Show("Não há cliente com Id = 3 para deletar.")
+        Else
+            db.Clientes.Attach(clienteDeletado)
+            ' The Deleted state makes SaveChanges remove this customer's row.
+            db.Entry(clienteDeletado).State = EntityState.Deleted
+            db.SaveChanges()
+        End If
 
         ConsultaObjetos(db)
+        db.Dispose()
 
     End Sub
 
@@ -77,6 +87,7 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim _db As New ClientesDB()
         ConsultaObjetos(_db)
+        _db.Dispose()
     End Sub
 
 End Class

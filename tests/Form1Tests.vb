@@ -32,9 +32,10 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Alterar_TrocaOEmailDoId1_EFalhaSemEle()
+    Public Sub Alterar_TrocaOEmailDoId1_EAvisaSemEle()
         janela.Show()
-        Assert.Throws(Of InvalidOperationException)(Sub() Clicar("bntAlterarObjeto"))
+        Assert.True(ClicarEFecharAviso("bntAlterarObjeto"))
+        Assert.Empty(Tabela())
         Semear("Ana", "Bia")
         Clicar("bntAlterarObjeto")
         Assert.Equal({"1-Ana-fulano@outro.example", "2-Bia-bia@mail.example"}, Tabela())
@@ -42,13 +43,14 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Deletar_RemoveOId3_EFalhaSemEle()
+    Public Sub Deletar_RemoveOId3_EAvisaSemEle()
         Semear("Ana", "Bia", "Caio")
         janela.Show()
         Clicar("btnDeletarObjeto")
         Assert.Equal({"1-Ana-ana@mail.example", "2-Bia-bia@mail.example"}, Tabela())
         Assert.Equal(Tabela(), Lista())
-        Assert.Throws(Of InvalidOperationException)(Sub() Clicar("btnDeletarObjeto"))
+        Assert.True(ClicarEFecharAviso("btnDeletarObjeto"))
+        Assert.Equal(Tabela(), Lista())
     End Sub
 
     <Fact>
@@ -56,11 +58,30 @@ Public Class Form1Tests
         janela.Show()
         Clicar("btnSair")
         Assert.False(janela.Visible)
+        ' Takes the quit message that Application.Exit posts, so that it closes no later message box.
+        Application.DoEvents()
     End Sub
 
     Private Sub Clicar(botao As String)
         CType(janela.Controls(botao), Button).PerformClick()
     End Sub
+
+    ''' <summary>Clicks the button and closes the message box that it shows; False when none shows.</summary>
+    Private Function ClicarEFecharAviso(botao As String) As Boolean
+        Dim avisou = False
+        Using relogio As New Timer With {.Interval = 100}
+            AddHandler relogio.Tick, Sub()
+                                         Dim aviso = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot janela)
+                                         If aviso IsNot Nothing Then
+                                             avisou = True
+                                             aviso.Close()
+                                         End If
+                                     End Sub
+            relogio.Start()
+            Clicar(botao)
+        End Using
+        Return avisou
+    End Function
 
     Private Function Lista() As String()
         Return CType(janela.Controls("lstObjetos"), ListBox).Items.Cast(Of String)().ToArray()
