@@ -10,10 +10,7 @@ Public Class Form1
         novoCliente.nome = "Fulano"
         novoCliente.email = "fulano@mail.example"
 
-        Dim cliente As Cliente
-        cliente = novoCliente
-
-        db.Clientes.Add(cliente)
+        db.Clientes.Add(novoCliente)
         db.SaveChanges()
 
         ConsultaObjetos(db)
