@@ -23,7 +23,7 @@ Partial Class Form1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.btnIncluirObjeto = New System.Windows.Forms.Button
-        Me.bntAlterarObjeto = New System.Windows.Forms.Button
+        Me.btnAlterarObjeto = New System.Windows.Forms.Button
         Me.btnDeletarObjeto = New System.Windows.Forms.Button
         Me.lstObjetos = New System.Windows.Forms.ListBox
         Me.btnSair = New System.Windows.Forms.Button
@@ -39,15 +39,15 @@ Partial Class Form1
         Me.btnIncluirObjeto.Text = "Incluir"
         Me.btnIncluirObjeto.UseVisualStyleBackColor = True
         '
-        'bntAlterarObjeto
+        'btnAlterarObjeto
         '
-        Me.bntAlterarObjeto.Location = New System.Drawing.Point(137, 219)
-        Me.bntAlterarObjeto.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
-        Me.bntAlterarObjeto.Name = "bntAlterarObjeto"
-        Me.bntAlterarObjeto.Size = New System.Drawing.Size(100, 28)
-        Me.bntAlterarObjeto.TabIndex = 1
-        Me.bntAlterarObjeto.Text = "Alterar"
-        Me.bntAlterarObjeto.UseVisualStyleBackColor = True
+        Me.btnAlterarObjeto.Location = New System.Drawing.Point(137, 219)
+        Me.btnAlterarObjeto.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
+        Me.btnAlterarObjeto.Name = "btnAlterarObjeto"
+        Me.btnAlterarObjeto.Size = New System.Drawing.Size(100, 28)
+        Me.btnAlterarObjeto.TabIndex = 1
+        Me.btnAlterarObjeto.Text = "Alterar"
+        Me.btnAlterarObjeto.UseVisualStyleBackColor = True
         '
         'btnDeletarObjeto
         '
@@ -87,7 +87,7 @@ Partial Class Form1
         Me.Controls.Add(Me.btnSair)
         Me.Controls.Add(Me.lstObjetos)
         Me.Controls.Add(Me.btnDeletarObjeto)
-        Me.Controls.Add(Me.bntAlterarObjeto)
+        Me.Controls.Add(Me.btnAlterarObjeto)
         Me.Controls.Add(Me.btnIncluirObjeto)
         Me.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
         Me.Name = "Form1"
@@ -96,7 +96,7 @@ Partial Class Form1
 
     End Sub
     Friend WithEvents btnIncluirObjeto As System.Windows.Forms.Button
-    Friend WithEvents bntAlterarObjeto As System.Windows.Forms.Button
+    Friend WithEvents btnAlterarObjeto As System.Windows.Forms.Button
     Friend WithEvents btnDeletarObjeto As System.Windows.Forms.Button
     Friend WithEvents lstObjetos As System.Windows.Forms.ListBox
     Friend WithEvents btnSair As System.Windows.Forms.Button

@@ -19,7 +19,7 @@ Public Class Form1
     End Sub
 
     'Alterar um Objeto 
-    Private Sub bntAlterarObjeto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntAlterarObjeto.Click
+    Private Sub btnAlterarObjeto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAlterarObjeto.Click
 
         Dim db As New ClientesDB()
 

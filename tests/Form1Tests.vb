@@ -34,10 +34,10 @@ Public Class Form1Tests
     <Fact>
     Public Sub Alterar_TrocaOEmailDoId1_EAvisaSemEle()
         janela.Show()
-        Assert.True(ClicarEFecharAviso("bntAlterarObjeto"))
+        Assert.True(ClicarEFecharAviso("btnAlterarObjeto"))
         Assert.Empty(Tabela())
         Semear("Ana", "Bia")
-        Clicar("bntAlterarObjeto")
+        Clicar("btnAlterarObjeto")
         Assert.Equal({"1-Ana-fulano@outro.example", "2-Bia-bia@mail.example"}, Tabela())
         Assert.Equal(Tabela(), Lista())
     End Sub
